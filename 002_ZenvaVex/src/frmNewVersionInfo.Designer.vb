@@ -37,14 +37,14 @@ Partial Class frmNewVersionInfo
         Me.txtInfo.ReadOnly = True
         Me.txtInfo.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtInfo.Size = New System.Drawing.Size(360, 150)
-        Me.txtInfo.TabIndex = 1
+        Me.txtInfo.TabIndex = 2
         '
         'cmdClose
         '
         Me.cmdClose.Location = New System.Drawing.Point(297, 205)
         Me.cmdClose.Name = "cmdClose"
         Me.cmdClose.Size = New System.Drawing.Size(75, 23)
-        Me.cmdClose.TabIndex = 2
+        Me.cmdClose.TabIndex = 1
         Me.cmdClose.Text = "閉じる"
         Me.cmdClose.UseVisualStyleBackColor = True
         '
