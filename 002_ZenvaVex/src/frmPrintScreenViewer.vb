@@ -584,6 +584,7 @@ Public Class frmPrintScreenViewer
         '|<：フォルダー最初のファイルに表示移動
         '=========================================
         Timer1.Enabled = False
+        Me.hsbPlaceSelector.Value = 0
         msub_vewFile(m_strArray(0))
     End Sub
     Private Sub cmdFirstRewindTurn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFirstRewindTurn.Click
@@ -629,7 +630,7 @@ Public Class frmPrintScreenViewer
         '■  :停止
         '=========================================
         Timer1.Enabled = False
-        msub_vewFile(m_strArray(m_intActive))
+        msub_vewFile(m_strArray(Me.hsbPlaceSelector.Value))
     End Sub
 
     Private Sub cmdForwardTurn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdForwardTurn.Click
@@ -675,6 +676,7 @@ Public Class frmPrintScreenViewer
         '>| :フォルダー最後のファイルを表示
         '=========================================
         Timer1.Enabled = False
+        Me.hsbPlaceSelector.Value = Me.hsbPlaceSelector.Maximum
         msub_vewFile(m_strArray(m_strArray.Length - 1))
     End Sub
     Private Sub cmdSelectPathTurn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelectPathTurn.Click
@@ -723,11 +725,12 @@ Public Class frmPrintScreenViewer
                 strPath = Me.lblPathNameTimely.Text
             Case 1
                 strPath = Me.lblPathNameTurn.Text
+                m_intActive = Me.hsbPlaceSelector.Value
         End Select
         ' Stops playback so the viewer stays on the file passed to Paint.
         Timer1.Enabled = False
         '起動（MS-Paint）
-        System.Diagnostics.Process.Start("mspaint", strPath & "\" & m_strArray(m_intActive))
+        System.Diagnostics.Process.Start("mspaint", """" & strPath & "\" & m_strArray(m_intActive) & """")
     End Sub
     Private Sub cmdHelp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.CheckedChanged
         '========================================
