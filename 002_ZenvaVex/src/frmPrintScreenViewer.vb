@@ -848,16 +848,24 @@ Public Class frmPrintScreenViewer
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Window bounds before full screen. Under Mono the window state alone neither fills the screen
+    ''' without a window manager nor comes back, so the bounds are set as well.
+    ''' </summary>
+    Private m_rctNormal As Rectangle
     Private Sub cmdFullScreen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFullScreen.CheckedChanged
         ' Both changes raise Resize, which re-anchors the menu, edit and help panels through
         ' msub_setFormInit.
         If Me.cmdFullScreen.Checked = True Then
+            m_rctNormal = Me.Bounds
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
             Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+            Me.Bounds = Screen.FromControl(Me).Bounds
             Me.cmdFullScreen.Text = "通常"
         Else
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
             Me.WindowState = System.Windows.Forms.FormWindowState.Normal
+            Me.Bounds = m_rctNormal
             Me.cmdFullScreen.Text = "全面"
         End If
 
