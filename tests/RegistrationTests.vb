@@ -3,13 +3,21 @@ Imports ZenvaVex
 Public Class RegistrationTests
     Inherits FormTest
 
-    <Fact>
-    Public Sub TheRightKeyIsStoredAndReadBackByANewInstance()
-        Dim reg As New clsRegistrationZenvaVexOriginal(MasterKey, "test_right_key", "Test-4711")
+    ''' <summary>
+    ''' Opens the dialog on this registry key with the password Test-4711 and enters Taro with this key.
+    ''' </summary>
+    Private Function Register(ByVal strRegistryKey As String, ByVal strEntered As String) As clsRegistrationZenvaVexOriginal
+        Dim reg As New clsRegistrationZenvaVexOriginal(MasterKey, strRegistryKey, "Test-4711")
         reg.Show()
         reg.txtUserName.Text = "Taro"
-        reg.txtRegistration.Text = "Test-4711"
+        reg.txtRegistration.Text = strEntered
         reg.cmdEntry.PerformClick()
+        Return reg
+    End Function
+
+    <Fact>
+    Public Sub TheRightKeyIsStoredAndReadBackByANewInstance()
+        Dim reg As clsRegistrationZenvaVexOriginal = Register("test_right_key", "Test-4711")
         Assert.True(reg.Registration)
         Assert.True(reg.IsDisposed)
 
@@ -26,12 +34,7 @@ Public Class RegistrationTests
 
     <Fact>
     Public Sub AWrongKeyWritesNothingAndTheDialogStaysOpen()
-        Dim reg As New clsRegistrationZenvaVexOriginal(MasterKey, "test_wrong_key", "Test-4711")
-        reg.Show()
-        reg.txtUserName.Text = "Taro"
-        reg.txtRegistration.Text = "Test-4712"
-        reg.cmdEntry.PerformClick()
-
+        Dim reg As clsRegistrationZenvaVexOriginal = Register("test_wrong_key", "Test-4712")
         Assert.False(reg.Registration)
         Assert.True(reg.Visible)
         Using regKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Reg\test_wrong_key")
