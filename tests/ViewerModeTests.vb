@@ -25,6 +25,26 @@ Public Class ViewerModeTests
     End Sub
 
     <Fact>
+    Public Sub TimelineFirstAndLastMoveTheFileIndexWithTheBar()
+        Dim frm As frmPrintScreenViewer = ShowViewer()
+        frm.cmdTimely.Checked = True
+        SelectFolder(frm, frm.cmdSelectPathTimely, ImageFolder("cap_100000.png", "cap_100005.png", "cap_100010.png"))
+
+        frm.cmdLastTimely.PerformClick()
+        frm.cmdStopTimely.PerformClick()
+        Assert.Equal("cap_100010.png", frm.lblFileNameTimely.Text)
+        Scroll(frm.hsbTimerTimely, 3)
+        Assert.Equal("cap_100005.png", frm.lblFileNameTimely.Text)
+
+        Scroll(frm.hsbTimerTimely, 10)
+        frm.cmdFirstTimely.PerformClick()
+        frm.cmdStopTimely.PerformClick()
+        Assert.Equal("cap_100000.png", frm.lblFileNameTimely.Text)
+        Scroll(frm.hsbTimerTimely, 7)
+        Assert.Equal("cap_100005.png", frm.lblFileNameTimely.Text)
+    End Sub
+
+    <Fact>
     Public Sub OneByOnePlaysToTheEndStopsOnTheShownFileAndMovesTheBar()
         Dim strFolder As String = ImageFolder("c.png", "a.png", "b.png", "d.jpg")
         Dim frm As frmPrintScreenViewer = ShowViewer()

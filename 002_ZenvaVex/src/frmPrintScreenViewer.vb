@@ -457,9 +457,10 @@ Public Class frmPrintScreenViewer
         '|<：フォルダー最初のファイルに表示移動
         '=========================================
         Timer1.Enabled = False
-        ' Setting Value raises no Scroll event, so m_intActive and m_intBeforeValue keep their old
-        ' values until msub_cngTimely next runs.
+        ' Setting Value raises no Scroll event, so m_intActive and m_intBeforeValue are set here.
         Me.hsbTimerTimely.Value = 0
+        m_intActive = 0
+        m_intBeforeValue = 0
         msub_vewFile(m_strArray(0))
     End Sub
 
@@ -551,6 +552,8 @@ Public Class frmPrintScreenViewer
         Timer1.Enabled = False
         ' Code may set Value up to Maximum, beyond where dragging stops.
         Me.hsbTimerTimely.Value = Me.hsbTimerTimely.Maximum
+        m_intActive = m_strArray.Length - 1
+        m_intBeforeValue = Me.hsbTimerTimely.Value
         msub_vewFile(m_strArray(m_strArray.Length - 1))
     End Sub
     Private Sub pnlTimely_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTimely.MouseDown, lblFileNameTimely.MouseDown, lblMach.MouseDown, Label2.MouseDown, lblSpeedTimely.MouseDown, lblPathNameTimely.MouseDown
