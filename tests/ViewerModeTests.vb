@@ -45,6 +45,35 @@ Public Class ViewerModeTests
     End Sub
 
     <Fact>
+    Public Sub AFolderWithoutUsableFilesLeavesNoFolderChosen()
+        Const strNoSelect As String = "[ フォルダーを選択してください ]"
+        Dim frm As frmPrintScreenViewer = ShowViewer()
+        frm.cmdTimely.Checked = True
+        SelectFolder(frm, frm.cmdSelectPathTimely, ImageFolder())
+        Assert.Equal(strNoSelect, frm.lblPathNameTimely.Text)
+
+        SelectFolder(frm, frm.cmdSelectPathTimely, ImageFolder("cap_100000.png", "cap_100005.png", "cap_100010.png"))
+        frm.cmdLastTimely.PerformClick()
+        SelectFolder(frm, frm.cmdSelectPathTimely, ImageFolder("cap_100000.png", "shot.png"))
+        Assert.Equal(strNoSelect, frm.lblPathNameTimely.Text)
+        frm.cmdStopTimely.PerformClick()
+        Scroll(frm.hsbTimerTimely, 1)
+        SelectFolder(frm, frm.cmdSelectPathTimely, ImageFolder("cap_100000.png"))
+        SelectFolder(frm, frm.cmdSelectPathTimely, ImageFolder())
+        Assert.Equal(strNoSelect, frm.lblPathNameTimely.Text)
+
+        frm.cmdTimely.Checked = False
+        frm.cmdTurn.Checked = True
+        SelectFolder(frm, frm.cmdSelectPathTurn, ImageFolder())
+        Assert.Equal(strNoSelect, frm.lblPathNameTurn.Text)
+        SelectFolder(frm, frm.cmdSelectPathTurn, ImageFolder("a.png", "b.png"))
+        frm.cmdForwardTurn.PerformClick()
+        SelectFolder(frm, frm.cmdSelectPathTurn, ImageFolder())
+        Assert.Equal(strNoSelect, frm.lblPathNameTurn.Text)
+        Assert.False(frm.Timer1.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub OneByOnePlaysToTheEndStopsOnTheShownFileAndMovesTheBar()
         Dim strFolder As String = ImageFolder("c.png", "a.png", "b.png", "d.jpg")
         Dim frm As frmPrintScreenViewer = ShowViewer()
@@ -95,8 +124,10 @@ Public Class ViewerModeTests
     End Sub
 
     <Fact>
-    Public Sub PlaybackButtonsDoNothingWhileNoFolderIsChosen()
+    Public Sub PlaybackAndEditButtonsDoNothingWhileNoFolderIsChosen()
         Dim frm As frmPrintScreenViewer = ShowViewer()
+        frm.cmdEdit.Checked = True
+        frm.cmdPaint.PerformClick()
         frm.cmdTimely.Checked = True
         For Each cmd As Button In {frm.cmdFirstTimely, frm.cmdFirstRewindTimely, frm.cmdRewindTimely, frm.cmdStopTimely,
                                    frm.cmdForwardTimely, frm.cmdFastForwardTimely, frm.cmdLastTimely}
@@ -110,5 +141,14 @@ Public Class ViewerModeTests
             cmd.PerformClick()
         Next
         Assert.False(frm.Timer1.Enabled)
+
+        SelectFolder(frm, frm.cmdSelectPathTurn, ImageFolder("a.png", "b.png"))
+        frm.cmdLastTurn.PerformClick()
+        frm.cmdTurn.Checked = False
+        frm.cmdTimely.Checked = True
+        SelectFolder(frm, frm.cmdSelectPathTimely, ImageFolder("cap_100000.png"))
+        frm.cmdTimely.Checked = False
+        frm.cmdTurn.Checked = True
+        frm.cmdPaint.PerformClick()
     End Sub
 End Class

@@ -84,8 +84,8 @@ Public Class frmPrintScreenViewer
                 intIndex = intIndex + 1
                 strFileName = Dir()
             Loop
-            ' An empty folder still returns True.
-            If blnErr = False Then
+            ' A folder without a .png file returns False, like a name without a time.
+            If blnErr = False And intIndex > 0 Then
                 blnRet = True
             End If
         Catch ex As Exception
@@ -123,7 +123,10 @@ Public Class frmPrintScreenViewer
                 intIndex = intIndex + 1
                 strFileName = Dir()
             Loop
-            blnRet = True
+            ' A folder without a matching file returns False.
+            If intIndex > 0 Then
+                blnRet = True
+            End If
         Catch ex As Exception
         End Try
         Return blnRet
@@ -411,6 +414,11 @@ Public Class frmPrintScreenViewer
             msub_vewFile(m_strArray(m_intActive))
             ' The next move compares against 0, matching the Value just set.
             m_intBeforeValue = 0
+        Else
+            ' Nothing usable was read: drop the list and go back to the no-folder marker, so the
+            ' buttons and the bar do nothing until a folder loads.
+            m_strArray = Nothing
+            Me.lblPathNameTimely.Text = mcst_strNoSelect
         End If
     End Sub
     Private Sub hsbTimerTimely_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles hsbTimerTimely.Scroll
@@ -703,6 +711,12 @@ Public Class frmPrintScreenViewer
 
             '先頭ファイル名を取得して、表示
             msub_vewFile(m_strArray(m_intActive))
+        Else
+            ' Nothing usable was read: stop, drop the list and go back to the no-folder marker, so
+            ' the buttons, the bar and the timer do nothing until a folder loads.
+            Timer1.Enabled = False
+            m_strArray = Nothing
+            Me.lblPathNameTurn.Text = mcst_strNoSelect
         End If
     End Sub
 
@@ -730,6 +744,10 @@ Public Class frmPrintScreenViewer
                 strPath = Me.lblPathNameTurn.Text
                 m_intActive = Me.hsbPlaceSelector.Value
         End Select
+        ' With no folder loaded in this mode there is no file to open.
+        If m_strArray Is Nothing Or strPath = mcst_strNoSelect Then
+            Exit Sub
+        End If
         ' Stops playback so the viewer stays on the file passed to Paint.
         Timer1.Enabled = False
         '起動（MS-Paint）
