@@ -73,10 +73,10 @@ Public Class frmPrintScreenViewer
 
                 m_strArray(intIndex) = strFileName
                 struct = mfnc_datInFileName(strFileName)
-                ' Nothing is the default Date, which TimeValue also returns for 00:00:00, so a
-                ' name stamped exactly midnight counts as having no time. One such name fails the
+                ' A name without a time gives Date.MaxValue, which TimeValue never returns, so a
+                ' name stamped exactly midnight still counts. One name without a time fails the
                 ' whole folder, leaving the arrays filled up to it.
-                If struct = Nothing Then
+                If struct = Date.MaxValue Then
                     blnErr = True
                     Exit Do
                 End If
@@ -136,7 +136,7 @@ Public Class frmPrintScreenViewer
     '=========================================================================
     Private Function mfnc_datInFileName(ByVal strFileName As String) As Date
         Dim ii As Integer
-        Dim struct As Date = Nothing
+        Dim struct As Date = Date.MaxValue
         If InStr(strFileName, "_") > 0 Then
             '　ファイル名に数値が含まれているときの処理
             '一文字ずつストリングをひも解く
@@ -309,8 +309,17 @@ Public Class frmPrintScreenViewer
                     End If
             End Select
             fis = New System.IO.FileStream(strPath & "\" & strFileName, IO.FileMode.Open)
-            Me.PictureBox1.Image = System.Drawing.Image.FromStream(fis)
-            fis.Close()
+            Dim imgBefore As System.Drawing.Image = Me.PictureBox1.Image
+            Try
+                Me.PictureBox1.Image = System.Drawing.Image.FromStream(fis)
+            Finally
+                ' Closed even when the file is no image.
+                fis.Close()
+            End Try
+            ' The image replaced is released at once.
+            If imgBefore IsNot Nothing Then
+                imgBefore.Dispose()
+            End If
             Me.PictureBox1.Refresh()
         Catch ex As Exception
         End Try
