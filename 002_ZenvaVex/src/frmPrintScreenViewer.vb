@@ -215,8 +215,8 @@ Public Class frmPrintScreenViewer
         VersionInfo.PNM = Me.Text
         'ＦＴＰで報告ファイルを作成した場所にアクセスする
         VersionInfo.URI = "ftp://ftp.softmaker.example/Version"
-        VersionInfo.UID = "versionuser"
-        VersionInfo.PWD = "<FTP_PASSWORD>"
+        VersionInfo.UID = System.Configuration.ConfigurationManager.AppSettings("VersionUser")
+        VersionInfo.PWD = System.Configuration.ConfigurationManager.AppSettings("VersionPassword")
         ' The version file is looked up by the assembly name plus ".txt", so renaming the assembly
         ' changes which file is read.
         VersionInfo.FNM = My.Application.Info.AssemblyName & ".txt"
