@@ -124,7 +124,7 @@ Public Class ViewerModeTests
     End Sub
 
     <Fact>
-    Public Sub PlaybackAndEditButtonsDoNothingWhileNoFolderIsChosen()
+    Public Sub ButtonsAndBarsDoNothingWhileNoFolderIsChosen()
         Dim frm As frmPrintScreenViewer = ShowViewer()
         frm.cmdEdit.Checked = True
         frm.cmdPaint.PerformClick()
@@ -142,13 +142,19 @@ Public Class ViewerModeTests
         Next
         Assert.False(frm.Timer1.Enabled)
 
-        SelectFolder(frm, frm.cmdSelectPathTurn, ImageFolder("a.png", "b.png"))
-        frm.cmdLastTurn.PerformClick()
+        SelectFolder(frm, frm.cmdSelectPathTurn, ImageFolder("a.png", "b.png", "c.png"))
+        Scroll(frm.hsbPlaceSelector, 1)
+        frm.cmdRewindTurn.PerformClick()
+        frm.cmdStopTurn.PerformClick()
         frm.cmdTurn.Checked = False
         frm.cmdTimely.Checked = True
+        Scroll(frm.hsbTimerTimely, 1)
         SelectFolder(frm, frm.cmdSelectPathTimely, ImageFolder("cap_100000.png"))
+        frm.cmdForwardTimely.PerformClick()
         frm.cmdTimely.Checked = False
         frm.cmdTurn.Checked = True
+        Assert.False(frm.Timer1.Enabled)
         frm.cmdPaint.PerformClick()
+        Scroll(frm.hsbPlaceSelector, 2)
     End Sub
 End Class

@@ -350,7 +350,7 @@ Public Class frmPrintScreenViewer
         ' and sets False on an already unchecked box, which raises nothing, so the recursion
         ' stops. This also runs on uncheck, setting m_intViewType to 0 either way. Resetting the
         ' other mode's path matters because both modes share m_strArray, and the placeholder makes
-        ' that mode's buttons exit early.
+        ' that mode's buttons and bar exit early.
         if Me.cmdTurn.Checked then
             'チェックの解除のみ受け入れる
             Me.cmdTimely.Checked = false
@@ -392,6 +392,8 @@ Public Class frmPrintScreenViewer
         else
             Me.pnlTurn.Visible = Me.cmdTurn.Checked
             Me.lblPathNameTimely.Text = mcst_strNoSelect
+            ' Timeline playback stops with its folder; its ticks would index this mode's list.
+            If m_intViewType <> 1 Then Timer1.Enabled = False
             m_intViewType = 1
         end if
     End Sub
@@ -424,9 +426,8 @@ Public Class frmPrintScreenViewer
             ' The next move compares against 0, matching the Value just set.
             m_intBeforeValue = 0
         Else
-            ' Nothing usable was read: drop the list and go back to the no-folder marker, so the
-            ' buttons and the bar do nothing until a folder loads.
-            m_strArray = Nothing
+            ' Nothing usable was read: back to the no-folder marker, so the buttons and the bar do
+            ' nothing until a folder loads.
             Me.lblPathNameTimely.Text = mcst_strNoSelect
         End If
     End Sub
@@ -438,7 +439,7 @@ Public Class frmPrintScreenViewer
         'スクロール位置が変わった
         '================================
         m_intScrollValue = Me.hsbTimerTimely.Value
-        If m_strArray Is Nothing Then
+        If m_strArray Is Nothing Or Me.lblPathNameTimely.Text = mcst_strNoSelect Then
             Exit Sub
         End If
         If m_strArray.Length = 0 Then
@@ -721,10 +722,9 @@ Public Class frmPrintScreenViewer
             '先頭ファイル名を取得して、表示
             msub_vewFile(m_strArray(m_intActive))
         Else
-            ' Nothing usable was read: stop, drop the list and go back to the no-folder marker, so
-            ' the buttons, the bar and the timer do nothing until a folder loads.
+            ' Nothing usable was read: stop and go back to the no-folder marker, so the buttons and
+            ' the bar do nothing until a folder loads.
             Timer1.Enabled = False
-            m_strArray = Nothing
             Me.lblPathNameTurn.Text = mcst_strNoSelect
         End If
     End Sub
@@ -940,7 +940,7 @@ Public Class frmPrintScreenViewer
         '==============================================================================
         '　ターンファイル表示
         '==============================================================================
-        If m_strArray Is Nothing Then
+        If m_strArray Is Nothing Or Me.lblPathNameTurn.Text = mcst_strNoSelect Then
             Exit Sub
         End If
         If m_strArray.Length = 0 Then
