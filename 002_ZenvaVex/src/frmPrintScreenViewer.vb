@@ -157,7 +157,7 @@ Public Class frmPrintScreenViewer
         End If
         Return struct
     End Function
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPrintScreenViewer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim str As String = ""
         Me.Text = mcst_strProgramName
         '=========================================
