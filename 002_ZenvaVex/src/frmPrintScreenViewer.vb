@@ -57,7 +57,7 @@ Public Class frmPrintScreenViewer
     '==============================================
     Private Function mfnc_blnGetFileNames() As Boolean
         Dim blnRet As Boolean = False
-        Dim struct As Date = Nothing
+        Dim datTime As Date = Nothing
         Dim blnErr As Boolean = False
         Dim intIndex As Integer = 0
         Try
@@ -72,15 +72,15 @@ Public Class frmPrintScreenViewer
                 ReDim Preserve m_datArray(intIndex)
 
                 m_strArray(intIndex) = strFileName
-                struct = mfnc_datInFileName(strFileName)
+                datTime = mfnc_datInFileName(strFileName)
                 ' A name without a time gives Date.MaxValue, which TimeValue never returns, so a
                 ' name stamped exactly midnight still counts. One name without a time fails the
                 ' whole folder, leaving the arrays filled up to it.
-                If struct = Date.MaxValue Then
+                If datTime = Date.MaxValue Then
                     blnErr = True
                     Exit Do
                 End If
-                m_datArray(intIndex) = struct
+                m_datArray(intIndex) = datTime
                 intIndex = intIndex + 1
                 strFileName = Dir()
             Loop
@@ -136,7 +136,7 @@ Public Class frmPrintScreenViewer
     '=========================================================================
     Private Function mfnc_datInFileName(ByVal strFileName As String) As Date
         Dim ii As Integer
-        Dim struct As Date = Date.MaxValue
+        Dim datTime As Date = Date.MaxValue
         If InStr(strFileName, "_") > 0 Then
             '　ファイル名に数値が含まれているときの処理
             '一文字ずつストリングをひも解く
@@ -148,14 +148,14 @@ Public Class frmPrintScreenViewer
                     If IsDate(Mid(strFileName, ii + 1, 2) & ":" & _
                               Mid(strFileName, ii + 3, 2) & ":" & _
                               Mid(strFileName, ii + 5, 2)) Then
-                        struct = TimeValue(Mid(strFileName, ii + 1, 2) & ":" & _
-                                           Mid(strFileName, ii + 3, 2) & ":" & _
-                                           Mid(strFileName, ii + 5, 2))
+                        datTime = TimeValue(Mid(strFileName, ii + 1, 2) & ":" & _
+                                            Mid(strFileName, ii + 3, 2) & ":" & _
+                                            Mid(strFileName, ii + 5, 2))
                     End If
                 End If
             Next
         End If
-        Return struct
+        Return datTime
     End Function
     Private Sub frmPrintScreenViewer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim str As String = ""
