@@ -47,10 +47,8 @@ Public Class frmPrintScreenViewer
     '========================================='
     '前回時刻からの経過秒数を返す
     '========================================='
-    Private Function mfnc_lngInterval(ByVal datValue As Date) As Integer
-        Dim intRet As Integer = 0
-        intRet = CInt(DateDiff(DateInterval.Second, m_datArray(0), datValue))
-        Return intRet
+    Private Function mfnc_intInterval(ByVal datValue As Date) As Integer
+        Return CInt(DateDiff(DateInterval.Second, m_datArray(0), datValue))
     End Function
     '==============================================
     '　ファイル名から時刻を取得する
@@ -410,7 +408,7 @@ Public Class frmPrintScreenViewer
         ' gives 301.
         If Me.lblPathNameTimely.Text <> mcst_strNoSelect And mfnc_blnGetFileNames() Then
             '　フォルダー内のファイルすべての場合
-            Me.hsbTimerTimely.Maximum = mfnc_lngInterval(m_datArray(m_datArray.Length - 1)) + 1
+            Me.hsbTimerTimely.Maximum = mfnc_intInterval(m_datArray(m_datArray.Length - 1)) + 1
 
             If Me.hsbTimerTimely.Maximum > 0 Then
                 ' A tenth of the range plus one keeps LargeChange at least 1: Maximum 5 gives
