@@ -232,7 +232,6 @@ Public Class frmPrintScreenViewer
     ''' index 2, and back to 5 gives index 1.
     ''' </summary>
     Private Function mfnc_intFileName(ByVal blnStep As Boolean) As Integer
-        Dim intRet As Integer = 0
         '現在のスクロールバー値の時間を求める
         Dim datCompare As Date = DateAdd(DateInterval.Second, m_intScrollValue, m_datArray(0))
         Select Case True
@@ -278,8 +277,7 @@ Public Class frmPrintScreenViewer
                 End If
 
         End Select
-        intRet = m_intActive
-        Return intRet
+        Return m_intActive
     End Function
 
     ''' <summary>
