@@ -111,7 +111,7 @@ Public Class frmPrintScreenViewer
                     strExt = "tif*"
                 Case Me.optFileType5.Checked = True
                     ' Lists every file, images or not; a file that cannot be loaded is skipped
-                    ' silently by msub_vewFile.
+                    ' silently by msub_viewFile.
                     strExt = "*"
             End Select
             Dim strFileName As String = Dir(Me.lblPathNameTurn.Text & "\*." & strExt)
@@ -285,7 +285,7 @@ Public Class frmPrintScreenViewer
     ''' placeholder test, so it changes even when no folder is chosen. Any failure, such as a
     ''' missing or non-image file, is swallowed and the previous image stays.
     ''' </summary>
-    Private Sub msub_vewFile(ByVal strFileName As String)
+    Private Sub msub_viewFile(ByVal strFileName As String)
         Try
             Dim fis As System.IO.FileStream
             Dim strPath As String = ""
@@ -418,7 +418,7 @@ Public Class frmPrintScreenViewer
             m_intActive = 0
 
             '先頭ファイル名を取得して、表示
-            msub_vewFile(m_strArray(m_intActive))
+            msub_viewFile(m_strArray(m_intActive))
             ' The next move compares against 0, matching the Value just set.
             m_intBeforeValue = 0
         Else
@@ -448,7 +448,7 @@ Public Class frmPrintScreenViewer
                 blnStep = True
             End If
             Dim strFileName As String = m_strArray(mfnc_intFileName(blnStep))
-            msub_vewFile(strFileName)
+            msub_viewFile(strFileName)
             m_intBeforeValue = m_intScrollValue
         End If
     End Sub
@@ -475,7 +475,7 @@ Public Class frmPrintScreenViewer
         Me.hsbTimerTimely.Value = 0
         m_intActive = 0
         m_intBeforeValue = 0
-        msub_vewFile(m_strArray(0))
+        msub_viewFile(m_strArray(0))
     End Sub
 
     Private Sub cmdFirstRewindTimely_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFirstRewindTimely.Click
@@ -520,7 +520,7 @@ Public Class frmPrintScreenViewer
         '■ :停止
         '=========================================
         Timer1.Enabled = False
-        msub_vewFile(m_strArray(m_intActive))
+        msub_viewFile(m_strArray(m_intActive))
     End Sub
 
     Private Sub cmdForwardTimely_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdForwardTimely.Click
@@ -568,7 +568,7 @@ Public Class frmPrintScreenViewer
         Me.hsbTimerTimely.Value = Me.hsbTimerTimely.Maximum
         m_intActive = m_strArray.Length - 1
         m_intBeforeValue = Me.hsbTimerTimely.Value
-        msub_vewFile(m_strArray(m_strArray.Length - 1))
+        msub_viewFile(m_strArray(m_strArray.Length - 1))
     End Sub
     Private Sub pnlTimely_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTimely.MouseDown, lblFileNameTimely.MouseDown, lblMach.MouseDown, Label2.MouseDown, lblSpeedTimely.MouseDown, lblPathNameTimely.MouseDown
         msub_MouseDown(Me.pnlTimely, e)
@@ -602,7 +602,7 @@ Public Class frmPrintScreenViewer
         '=========================================
         Timer1.Enabled = False
         Me.hsbPlaceSelector.Value = 0
-        msub_vewFile(m_strArray(0))
+        msub_viewFile(m_strArray(0))
     End Sub
     Private Sub cmdFirstRewindTurn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFirstRewindTurn.Click
         '=========================================
@@ -647,7 +647,7 @@ Public Class frmPrintScreenViewer
         '■  :停止
         '=========================================
         Timer1.Enabled = False
-        msub_vewFile(m_strArray(Me.hsbPlaceSelector.Value))
+        msub_viewFile(m_strArray(Me.hsbPlaceSelector.Value))
     End Sub
 
     Private Sub cmdForwardTurn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdForwardTurn.Click
@@ -694,7 +694,7 @@ Public Class frmPrintScreenViewer
         '=========================================
         Timer1.Enabled = False
         Me.hsbPlaceSelector.Value = Me.hsbPlaceSelector.Maximum
-        msub_vewFile(m_strArray(m_strArray.Length - 1))
+        msub_viewFile(m_strArray(m_strArray.Length - 1))
     End Sub
     Private Sub cmdSelectPathTurn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelectPathTurn.Click
         '=========================================
@@ -716,7 +716,7 @@ Public Class frmPrintScreenViewer
             m_intActive = 0
 
             '先頭ファイル名を取得して、表示
-            msub_vewFile(m_strArray(m_intActive))
+            msub_viewFile(m_strArray(m_intActive))
         Else
             ' Nothing usable was read: stop and go back to the no-folder marker, so the buttons and
             ' the bar do nothing until a folder loads.
@@ -793,7 +793,7 @@ Public Class frmPrintScreenViewer
                     Exit Sub
                 End If
                 Me.hsbPlaceSelector.Value += m_intStep
-                msub_vewFile(m_strArray(Me.hsbPlaceSelector.Value))
+                msub_viewFile(m_strArray(Me.hsbPlaceSelector.Value))
         End Select
     End Sub
 
@@ -942,7 +942,7 @@ Public Class frmPrintScreenViewer
         If m_strArray.Length = 0 Then
             Exit Sub
         End If
-        msub_vewFile(m_strArray(Me.hsbPlaceSelector.Value))
+        msub_viewFile(m_strArray(Me.hsbPlaceSelector.Value))
     End Sub
 
     Private Sub hsbSpeedTurn_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles hsbSpeedTurn.Scroll
